@@ -287,7 +287,8 @@ Public Class frmMain
     End Sub
 
     Private Sub HelpAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HelpAbout.Click
-
+        '--- Show the About box, named with the form's title
+        System.Windows.Forms.MessageBox.Show("About" & string_MAIN_FORM_TEXT, string_MAIN_FORM_TEXT)
     End Sub
 
     Private Sub mnuTimerStartStopTimer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTimerStartStopTimer.Click
