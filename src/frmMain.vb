@@ -70,7 +70,7 @@ Public Class frmMain
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
 
         TmrCountDownTimer.Stop()
-        tmrAlarm.Start()
+        tmrAlarm.Stop()
         Me.Close()
 
     End Sub

@@ -139,13 +139,15 @@ Public Class frmMainTests
         End Using
     End Sub
 
-    ''' <summary>The button and both menu items close the window, which ends the program's message loop.</summary>
+    ''' <summary>The button and both menu items close the window with the alarm stopped, which ends the program's message loop.</summary>
     <Fact>
     Public Sub EachExitClosesTheWindowAndEndsTheProgram()
         For i As Integer = 0 To 2
             Dim f As New frmMain()
             Dim exitItem As Object = New Object() {f.btnExit, f.mnuFileExit, f.contextmnuFileExit}(i)
             Dim closed As Boolean = False
+            Dim alarmAtClose As Boolean = True
+            AddHandler f.FormClosing, Sub() alarmAtClose = f.tmrAlarm.Enabled
             Dim exitNow As New Timer With {.Interval = 50}
             AddHandler exitNow.Tick, Sub()
                                          exitNow.Stop()
@@ -156,6 +158,7 @@ Public Class frmMainTests
             exitNow.Start()
             Application.Run(f)
             Assert.True(closed)
+            Assert.False(alarmAtClose)
         Next
     End Sub
 
