@@ -159,11 +159,7 @@ Public Class frmMain
 
 #Region " Form Methods "
 
-    ''' <summary>
-    ''' The parameter hides the field of the same name. This method only reads it and changes
-    ''' nothing but the label.
-    ''' </summary>
-    Private Sub CalculateTimeRemaining(ByVal Sender As Object, ByVal e As System.EventArgs, ByVal mintTimeRemaining As Integer)
+    Private Sub CalculateTimeRemaining(ByVal Sender As Object, ByVal e As System.EventArgs, ByVal intTotalSecondsRemaining As Integer)
 
         '--- Ouput: Show Hours, Minutes, Seconds if the time 
         '--- remaining greater than or 1 hr
@@ -182,7 +178,7 @@ Public Class frmMain
         Dim strTimeToDisplay As String = ""
 
         intTimeRemaining = 0
-        intTimeRemaining = mintTimeRemaining
+        intTimeRemaining = intTotalSecondsRemaining
         ' For example, 3725 seconds gives 1 hour, 2 minutes and 5 seconds, shown as "1:02:05".
         ' Hours are not capped at 24, so 90000 shows "25:00:00".
         intHoursRemaining = intTimeRemaining \ 3600
